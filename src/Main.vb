@@ -61,14 +61,14 @@ Public Class Main
     ''' <summary>
     ''' Every tulipcast tag is read, and later tags override earlier ones. Keys not listed are
     ''' ignored. For example, &lt;tulipcast alpha="200" height="300"&gt; gives Alpha 200 and Height
-    ''' 324.
+    ''' 324. A key without a numeric value is ignored too.
     ''' </summary>
     Private Sub AnalyzeHTML(ByVal strHtml As String)
 
         Dim tul As String
-        ' The lazy .*? stops the match at the first >.
+        ' The lazy .*? stops the match at the first >, leaving out a self-closing slash.
         Dim r2 As New System.Text.RegularExpressions.Regex( _
-            "<tulipcast (.*?)>", _
+            "<tulipcast (.*?)/?>", _
             System.Text.RegularExpressions.RegexOptions.IgnoreCase Or _
             System.Text.RegularExpressions.RegexOptions.Compiled)
 
@@ -84,6 +84,7 @@ Public Class Main
                 tul = Replace(tul, """", "")
                 tul = tul.ToUpper()
                 element2 = Split(tul, "=")
+                If UBound(element2) < 1 OrElse Not IsNumeric(element2(1)) Then Continue For
 
                 Select Case element2(0)
                     Case "ALPHA"

@@ -57,6 +57,11 @@ Public Class JobTests
             Assert.Equal(200, Module1.Alpha)
             Assert.Equal(255, Module1.ColorKey)
             Assert.Equal(New Rectangle(20, 10, 400, 324), main.Bounds)
+
+            ' A key without a value, a value that is not a number and a self-closing slash.
+            main.AxWebBrowser1.Navigate2(WritePage("<tulipcast width colorkey=""red"" alpha=""150""/>"))
+            Assert.Equal(150, Module1.Alpha)
+            Assert.Equal(255, Module1.ColorKey)
         End Using
     End Sub
 
