@@ -33,7 +33,7 @@ Public Class Main
         SetLayeredWindowAttributes(Me.Handle.ToInt32, ColorKey, Alpha, LWA_COLORKEY Or LWA_ALPHA)
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A command-line argument is used as the address. An empty one falls back to HomePage.
         Dim cmd As String = Command()
 
