@@ -65,43 +65,43 @@ Public Class Main
     ''' </summary>
     Private Sub AnalyzeHTML(ByVal strHtml As String)
 
-        Dim tul As String
+        Dim attribute As String
         ' The lazy .*? stops the match at the first >, leaving out a self-closing slash.
-        Dim r2 As New System.Text.RegularExpressions.Regex( _
+        Dim tagPattern As New System.Text.RegularExpressions.Regex( _
             "<tulipcast (.*?)/?>", _
             System.Text.RegularExpressions.RegexOptions.IgnoreCase Or _
             System.Text.RegularExpressions.RegexOptions.Compiled)
 
-        Dim m As System.Text.RegularExpressions.Match = r2.Match(strHtml)
+        Dim m As System.Text.RegularExpressions.Match = tagPattern.Match(strHtml)
 
         Do While m.Success
 
             ' Attributes are split on single spaces, so values cannot contain spaces.
-            Dim element() As String = Split(m.Groups(1).ToString(), " ", -1)
-            Dim element2() As String
+            Dim attributes() As String = Split(m.Groups(1).ToString(), " ", -1)
+            Dim keyValue() As String
 
-            For Each tul In element
-                tul = Replace(tul, """", "")
-                tul = tul.ToUpper()
-                element2 = Split(tul, "=")
-                If UBound(element2) < 1 OrElse Not IsNumeric(element2(1)) Then Continue For
+            For Each attribute In attributes
+                attribute = Replace(attribute, """", "")
+                attribute = attribute.ToUpper()
+                keyValue = Split(attribute, "=")
+                If UBound(keyValue) < 1 OrElse Not IsNumeric(keyValue(1)) Then Continue For
 
-                Select Case element2(0)
+                Select Case keyValue(0)
                     Case "ALPHA"
-                        Alpha = CType(element2(1), Integer)
+                        Alpha = CType(keyValue(1), Integer)
                     Case "COLORKEY"
                         ' The value is a decimal COLORREF, for example 16777215 for white or 255
                         ' for red.
-                        ColorKey = CType(element2(1), Integer)
+                        ColorKey = CType(keyValue(1), Integer)
                     Case "TOP"
-                        Me.Top = element2(1)
+                        Me.Top = keyValue(1)
                     Case "LEFT"
-                        Me.Left = element2(1)
+                        Me.Left = keyValue(1)
                     Case "WIDTH"
-                        Me.Width = element2(1)
+                        Me.Width = keyValue(1)
                     Case "HEIGHT"
                         ' The 24 matches the menu strip height set in the designer.
-                        Me.Height = CType(element2(1), Integer) + 24
+                        Me.Height = CType(keyValue(1), Integer) + 24
                 End Select
             Next
 
