@@ -30,7 +30,7 @@ Public Class Main
         Me.MenuStrip1.Hide()
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         SetWindowLong(Me.Handle, GWL_EXSTYLE, GetWindowLong(Me.Handle, GWL_EXSTYLE) Or WS_EX_LAYERED)
-        SetLayeredWindowAttributes(Me.Handle.ToInt32, ColorKey, Alpha, LWA_COLORKEY Or LWA_ALPHA)
+        SetLayeredWindowAttributes(Me.Handle, ColorKey, Alpha, LWA_COLORKEY Or LWA_ALPHA)
     End Sub
 
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -43,9 +43,9 @@ Public Class Main
 
 
         If cmd <> "" Then
-            Me.AxWebBrowser1.Navigate2(cmd.ToString())
+            Me.AxWebBrowser1.Navigate2(cmd)
         Else
-            Me.AxWebBrowser1.Navigate2(HomePage.ToString())
+            Me.AxWebBrowser1.Navigate2(HomePage)
         End If
     End Sub
 
@@ -55,7 +55,7 @@ Public Class Main
     Private Sub AxWebBrowser1_DocumentComplete(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_DocumentCompleteEvent) Handles AxWebBrowser1.DocumentComplete
 
         AnalyzeHTML(AxWebBrowser1.Document.documentElement.outerHTML)
-        SetLayeredWindowAttributes(Me.Handle.ToInt32, ColorKey, Alpha, LWA_COLORKEY Or LWA_ALPHA)
+        SetLayeredWindowAttributes(Me.Handle, ColorKey, Alpha, LWA_COLORKEY Or LWA_ALPHA)
     End Sub
 
     ''' <summary>

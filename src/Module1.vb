@@ -14,9 +14,9 @@ Module Module1
 	Public Const LWA_COLORKEY As Short = 1
 	Public Const LWA_ALPHA As Short = 2
 	''' <summary>
-	''' This is -20, the extended-style index read and written by GetWindowLong and SetWindowLong.
+	''' The extended-style index read and written by GetWindowLong and SetWindowLong.
 	''' </summary>
-	Public Const GWL_EXSTYLE As Short = (0 - 20)
+	Public Const GWL_EXSTYLE As Short = -20
 	
 	''' <summary>
 	''' SetWindowLong replaces the whole extended style, so callers read it with GetWindowLong first
